@@ -9,16 +9,16 @@ Namespace Data
   Public Class Repository
 
 #Region "Member Fields"
-    Private _birthAndDeathProvider As Providers.BirthAndDeathProvider
-    Private _documentProvider As Providers.DocumentProvider
+    Private _birthAndDeathProvider As Providers.SQL.BirthAndDeathProviderSQL
+    Private _documentProvider As Providers.SQL.DocumentProviderSQL
     Private _optionProvider As OptionProvider
 #End Region
 
 #Region "Properties"
-    Public ReadOnly Property BirthsAndDeaths() As BirthAndDeathProvider
+    Public ReadOnly Property BirthsAndDeaths() As Providers.SQL.BirthAndDeathProviderSQL
       Get
         If _birthAndDeathProvider Is Nothing Then
-          _birthAndDeathProvider = New BirthAndDeathProvider()
+          _birthAndDeathProvider = New Providers.SQL.BirthAndDeathProviderSQL()
         End If
         Return _birthAndDeathProvider
       End Get
@@ -27,10 +27,10 @@ Namespace Data
     ''' <summary>
     ''' Despite the property name, this returns the document provider.
     ''' </summary>
-    Public ReadOnly Property Makes() As DocumentProvider
+    Public ReadOnly Property Makes() As Providers.SQL.DocumentProviderSQL
       Get
         If _documentProvider Is Nothing Then
-          _documentProvider = New DocumentProvider()
+          _documentProvider = New Providers.SQL.DocumentProviderSQL()
         End If
         Return _documentProvider
       End Get
