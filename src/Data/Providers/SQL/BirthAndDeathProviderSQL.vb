@@ -30,8 +30,9 @@ Namespace Data.Providers.SQL
             ' Zero means the option has not been read yet, so a stored value of 0 is queried again
             ' on every read.
             If _maxReturns = 0 Then
-                _maxReturns = _data.Options.Where(Function(o) o.OptionKey = "max_locate_docs").Select(Function(o) o.OptionValue).
-                    FirstOrDefault(Function(x) If(x Is Nothing, 5000, CInt(x)))
+                Dim x = _data.Options.Where(Function(o) o.OptionKey = "max_locate_docs").Select(Function(o) o.OptionValue).
+                    FirstOrDefault()
+                _maxReturns = If(x Is Nothing, 5000, CInt(x))
             End If
             Return _maxReturns
         End Get
