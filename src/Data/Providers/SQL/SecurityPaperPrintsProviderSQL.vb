@@ -46,8 +46,7 @@ Namespace Data.Providers.SQL
       ' Unlike the birth and death Add, this does not set any ObjectState. The result is True when
       ' SaveChanges wrote at least one object.
       _data.SecurityPaperPrints.AddObject(securityPaperPrintRecord)
-      Dim retVal As Boolean = _data.SaveChanges()
-      Return retVal
+      Return _data.SaveChanges()
     End Function
 
     ''' <summary>
