@@ -30,9 +30,9 @@ Namespace Data.Providers.SQL
             ' Zero means the option has not been read yet, so a stored value of 0 is queried again
             ' on every read.
             If _maxReturns = 0 Then
-                Dim x = _data.Options.Where(Function(o) o.OptionKey = "max_locate_docs").Select(Function(o) o.OptionValue).
+                Dim optionValue = _data.Options.Where(Function(o) o.OptionKey = "max_locate_docs").Select(Function(o) o.OptionValue).
                     FirstOrDefault()
-                _maxReturns = If(x Is Nothing, 5000, CInt(x))
+                _maxReturns = If(optionValue Is Nothing, 5000, CInt(optionValue))
             End If
             Return _maxReturns
         End Get
@@ -61,11 +61,11 @@ Namespace Data.Providers.SQL
     Public Function GetBirthAndDeathRecord(ByVal birthAndDeathID As Integer) As Domain.BirthAndDeath
       ' Gives Nothing when no record has this id. A found record is marked Existing so callers
       ' treat it as already stored.
-      Dim bad = (From bd In _data.BirthAndDeaths Where bd.BirthDeathID = birthAndDeathID).FirstOrDefault()
-      If bad IsNot Nothing Then
-        bad.ObjectState = Enums.DomainObjectStates.Existing
+      Dim birthAndDeath = (From bd In _data.BirthAndDeaths Where bd.BirthDeathID = birthAndDeathID).FirstOrDefault()
+      If birthAndDeath IsNot Nothing Then
+        birthAndDeath.ObjectState = Enums.DomainObjectStates.Existing
       End If
-      Return bad
+      Return birthAndDeath
     End Function
 
     Public Function GetBirthAndDeathByDocument(ByVal documentID As Integer) As Domain.BirthAndDeath
