@@ -1,6 +1,6 @@
 Namespace Domain
 ''' <summary>
-''' A stored option: a value under one of the key names in Options.Keys.
+''' A stored option: a value under its key name, such as those in Options.Keys or max_locate_docs.
 ''' </summary>
 Public Class [Option]
   <Key()>
